@@ -1,5 +1,6 @@
 'The title bar of the theme that skins Form1, driven through its mouse handlers.
 Public Class ReactorThemeTests
+    Implements IDisposable
     Private ReadOnly Form As New Form1
     Private ReadOnly Theme As Control = Form.Controls("ReactorTheme1")
 
@@ -19,7 +20,6 @@ Public Class ReactorThemeTests
         Mouse("OnMouseUp", 150, 30)
         Mouse("OnMouseMove", 300, 300)
         Assert.Equal(New Point(start.X + 50, start.Y + 20), Form.Location)
-        Form.Close()
     End Sub
 
     <Fact>
@@ -29,5 +29,9 @@ Public Class ReactorThemeTests
         Form.Show()
         Mouse("OnMouseDown", Theme.Width - 10, 10)
         Assert.True(closed)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Form.Dispose()
     End Sub
 End Class

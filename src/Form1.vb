@@ -33,9 +33,9 @@ Public Class Form1
 
     Private Sub ReactorButton3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReactorButton3.Click
         Try
-            If OpenFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
             OpenFileDialog1.InitialDirectory = ddir
             OpenFileDialog1.Title = "Open File"
+            If OpenFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
             ' ReadAllText follows a byte order mark, else reads UTF-8.
             TextBox1.Text = IO.File.ReadAllText(OpenFileDialog1.FileName)
         Catch ex As Exception
@@ -46,9 +46,9 @@ Public Class Form1
 
     Private Sub ReactorButton4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReactorButton4.Click
         Try
-            If SaveFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
             SaveFileDialog1.Title = "Save To..."
             SaveFileDialog1.InitialDirectory = ddir
+            If SaveFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
             ' This constructor overwrites an existing file and writes UTF-8 without a byte order
             ' mark.
             Dim sw As New IO.StreamWriter(SaveFileDialog1.FileName)
